@@ -226,6 +226,9 @@ Public Class frmStravenky
         lblHorizontDistanc.Text = (HScrollBarHorizontDistanc.Value / 10)
 
     End Sub
+    Private Sub VScrollBarCount_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VScrollBarCount.ValueChanged
+        lblEnvelopesCount.Text = VScrollBarCount.Value
+    End Sub
     Private Sub cbReceivers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub ListBox_Clients_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox_Clients.SelectedIndexChanged
@@ -396,7 +399,9 @@ Public Class frmStravenky
         tbFontReceiver.Text = FontReciever.ToString
         txtReciever.Text = tmpSablona.Address
         Try
-            tbFontReceiver.Text = FontReciever.ToString()
+            tbFontSchool.Text = FontSchool.ToString()
+            tbFontDay.Text = FontDay.ToString()
+            tbFontMonth.Text = FontMonth.ToString()
         Catch ex As Exception
         End Try
     End Function

@@ -456,6 +456,7 @@ Public Class C_PageLabelsEng
                         .PageSizeWidth = CInt(row("PageSizeWidth"))
                         .PageSizeHeight = CInt(row("PageSizeHeight"))
                         .LeftCornerDistanc = CInt(row("LeftCornerDistanc"))
+                        .UpCornerDistanc = CInt(row("UpCornerDistanc"))
                         .ColumnsDistanc = CInt(row("ColumnsDistanc"))
                         .RowsDistanc = CInt(row("RowsDistanc"))
                         .ColumnsCount = CInt(row("ColumnsCount"))
