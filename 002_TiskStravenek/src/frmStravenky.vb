@@ -309,7 +309,9 @@ Public Class frmStravenky
                 report.Print()
             Next
         Else
+            Dim oPrintController As System.Drawing.Printing.PrintController = report.PrintController
             DlgPreview.ShowDialog()
+            report.PrintController = oPrintController
         End If
 
     End Sub
