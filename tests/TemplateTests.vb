@@ -58,4 +58,32 @@ Public Class TemplateTests
         other.Add(one)
         Assert.Same(templates, one.Parent)
     End Sub
+
+    <Fact>
+    Public Sub FileIsReadOnceAndARowThatCannotBeReadIsLeftOut()
+        Dim db As New DBPagesLabel
+        db.GetAllRecords()
+        Assert.Equal(1, db.GetAllRecords().Tables("PagesLabels").Rows.Count)
+
+        Dim noSchoolFont As C_PageLabels = NewTemplate("Skola")
+        noSchoolFont.FontSchool = Nothing
+        Dim templates As C_SeznamPagesLabels = New C_PageLabelsEng().GetPagesLabelsAll()
+        templates.Add(noSchoolFont)
+        Assert.True(noSchoolFont.Update())
+        Dim reloaded As C_SeznamPagesLabels = New C_PageLabelsEng().GetPagesLabelsAll()
+        Assert.Null(reloaded.ItemName("Skola"))
+        Assert.Equal(1, reloaded.Count)
+    End Sub
+
+    <Fact>
+    Public Sub CancelTakesBackFontsAndDistances()
+        Dim template As C_PageLabels = NewTemplate("Skola")
+        template.DistancDay = 10
+        template.Edit()
+        template.FontDay = New Font("Arial", 20)
+        template.DistancDay = 30
+        template.Cancel()
+        Assert.Equal(New Font("Arial", 9), template.FontDay)
+        Assert.Equal(10, template.DistancDay)
+    End Sub
 End Class

@@ -154,10 +154,11 @@ Public Class DBPagesLabel
 
 
     ''' <summary>
-    ''' Returns this object's own DataSet, so a later UpdatePage, InsertPage or DeletePage clears
-    ''' the tables the caller holds.
+    ''' Returns this object's own DataSet, read afresh, so a later GetAllRecords, UpdatePage,
+    ''' InsertPage or DeletePage clears the tables the caller holds.
     ''' </summary>
     Public Function GetAllRecords() As DataSet
+        oDataSet.Tables.Clear()
         oDataSet.ReadXml(DBListPagesLabels_filename)
         Return oDataSet
     End Function

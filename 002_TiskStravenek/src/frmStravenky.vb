@@ -304,6 +304,7 @@ Public Class frmStravenky
             End If
         End If
         If chkWithowtShowing.Checked Then
+            If ListBox_Clients.SelectedItems.Count = 0 Then report.Print()
             For Each oRecv As Object In ListBox_Clients.SelectedItems
                 txtReciever.Text = oRecv.ToString
                 report.Print()
@@ -313,6 +314,7 @@ Public Class frmStravenky
             DlgPreview.ShowDialog()
             report.PrintController = oPrintController
         End If
+        DlgPreview.Dispose()
 
     End Sub
     Private Sub report_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)

@@ -283,6 +283,14 @@ Public Class C_PageLabels
         old_mvarRowsDistanc = mvarRowsDistanc
         old_mvarColumnsCount = mvarColumnsCount
         old_mvarRowsCount = mvarRowsCount
+        old_mvarFontPrijmeni = mvarFontPrijmeni
+        old_mvarFontSchool = mvarFontSchool
+        old_mvarFontDay = mvarFontDay
+        old_mvarFontMonth = mvarFontMonth
+        old_mvarDistancPrijmeni = mvarDistancPrijmeni
+        old_mvarDistancSchool = mvarDistancSchool
+        old_mvarDistancDay = mvarDistancDay
+        old_mvarDistancMonth = mvarDistancMonth
         old_mvarLandscape = mvarLandscape
         old_mvarWithowtShowing = mvarWithowtShowing
         'nastaví mvarIsEdit indikaor editace
@@ -319,6 +327,14 @@ Public Class C_PageLabels
             mvarRowsDistanc = old_mvarRowsDistanc
             mvarColumnsCount = old_mvarColumnsCount
             mvarRowsCount = old_mvarRowsCount
+            mvarFontPrijmeni = old_mvarFontPrijmeni
+            mvarFontSchool = old_mvarFontSchool
+            mvarFontDay = old_mvarFontDay
+            mvarFontMonth = old_mvarFontMonth
+            mvarDistancPrijmeni = old_mvarDistancPrijmeni
+            mvarDistancSchool = old_mvarDistancSchool
+            mvarDistancDay = old_mvarDistancDay
+            mvarDistancMonth = old_mvarDistancMonth
             mvarLandscape = old_mvarLandscape
             mvarWithowtShowing = old_mvarWithowtShowing
             'nastavuje příznak editačního režimu na false
@@ -472,7 +488,8 @@ Public Class C_PageLabelsEng
                         .Landscape = CBool(row("Landscape"))
                         .WithowtShowing = CBool(row("WithowtShowing"))
                     Catch ex As Exception
-
+                        ' A row that can't be read is left out, so it is never saved back half filled.
+                        Continue For
                     End Try
                     ' inicializuje neměnitelné vlastnosti
                     .IsNew = False
