@@ -55,7 +55,7 @@ Public Class frmMyPrinterDialog
         Dim intIndexPrinterSize As Integer = -1
         Dim intDifference As Integer
         Dim intPrevioussDifference As Integer = 0
-        Dim currPapPrintDocerSize As PaperSize
+        Dim currPaperSize As PaperSize
 
         If (cbPrinters.SelectedIndex <> -1) Then
             Dim i As Integer
@@ -84,14 +84,14 @@ Public Class frmMyPrinterDialog
 
             For i = 0 To printDoc.PrinterSettings.PaperSizes.Count - 1
 
-                currPapPrintDocerSize = printDoc.PrinterSettings.PaperSizes.Item(i)
-                cbPageSizes.Items.Add(currPapPrintDocerSize)
+                currPaperSize = printDoc.PrinterSettings.PaperSizes.Item(i)
+                cbPageSizes.Items.Add(currPaperSize)
                 pbSearchFormat.Value = i
 
                 ' Distance is the sum of height and width gaps in hundredths of an inch. For
                 ' example, required A4 (827 x 1169) against Letter (850 x 1100) gives 69 + 23 =
                 ' 92.
-                intDifference = Math.Abs(mvarRequiredPaperSize.Height - currPapPrintDocerSize.Height) + Math.Abs(mvarRequiredPaperSize.Width - currPapPrintDocerSize.Width)
+                intDifference = Math.Abs(mvarRequiredPaperSize.Height - currPaperSize.Height) + Math.Abs(mvarRequiredPaperSize.Width - currPaperSize.Width)
 
                 ' The first size sets the starting best. The strict less-than keeps the earliest
                 ' size when two are equally close.
@@ -107,9 +107,9 @@ Public Class frmMyPrinterDialog
             Next
 
             cbPageSizes.SelectedIndex = intIndexPrinterSize
-            currPapPrintDocerSize = printDoc.PrinterSettings.PaperSizes.Item(intIndexPrinterSize)
-            txtSelectedFormat.Text = currPapPrintDocerSize.ToString
-            printDoc.DefaultPageSettings.PaperSize = currPapPrintDocerSize
+            currPaperSize = printDoc.PrinterSettings.PaperSizes.Item(intIndexPrinterSize)
+            txtSelectedFormat.Text = currPaperSize.ToString
+            printDoc.DefaultPageSettings.PaperSize = currPaperSize
             pbSearchFormat.Visible = False
         End If
     End Sub
