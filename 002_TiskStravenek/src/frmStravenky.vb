@@ -82,16 +82,16 @@ Public Class frmStravenky
         'Zobrazí hodnoty z konfiguračního souboru do formuláře
         cbTemplates.SelectedItem = oSeznamSablon.ItemName(o_setting.Last_Used_ID)
         lblWidthPage.Text = o_setting.PageSizeWidth
-        HScrollBarWidthPage.Value = o_setting.PageSizeWidth.ToString
+        HScrollBarWidthPage.Value = o_setting.PageSizeWidth
         lblHeightPage.Text = o_setting.PageSizeHeight
-        HScrollBarHeightPage.Value = o_setting.PageSizeHeight.ToString
+        HScrollBarHeightPage.Value = o_setting.PageSizeHeight
         lblTopCorner.Text = o_setting.UpCornerDistanc
-        HScrollBarTopCorner.Value = o_setting.UpCornerDistanc.ToString
+        HScrollBarTopCorner.Value = o_setting.UpCornerDistanc
         lblLeftCorner.Text = o_setting.LeftCornerDistanc
-        HScrollLeftCorner.Value = o_setting.LeftCornerDistanc.ToString
-        HScrollBarVerticalDistanc.Value = o_setting.RowsDistanc.ToString
+        HScrollLeftCorner.Value = o_setting.LeftCornerDistanc
+        HScrollBarVerticalDistanc.Value = o_setting.RowsDistanc
         lblVerticalDistanc.Text = o_setting.RowsDistanc / 10
-        HScrollBarHorizontDistanc.Value = o_setting.ColumnsDistanc.ToString
+        HScrollBarHorizontDistanc.Value = o_setting.ColumnsDistanc
         lblHorizontDistanc.Text = o_setting.ColumnsDistanc / 10
         txtReciever.Text = o_setting.Address
 
@@ -383,9 +383,9 @@ Public Class frmStravenky
         lblTopCorner.Text = tmpSablona.UpCornerDistanc
         HScrollBarTopCorner.Value = tmpSablona.UpCornerDistanc
         lblHorizontDistanc.Text = (tmpSablona.ColumnsDistanc / 10)
-        HScrollBarHorizontDistanc.Value = tmpSablona.ColumnsDistanc.ToString
+        HScrollBarHorizontDistanc.Value = tmpSablona.ColumnsDistanc
         lblVerticalDistanc.Text = (tmpSablona.RowsDistanc / 10)
-        HScrollBarVerticalDistanc.Value = tmpSablona.RowsDistanc.ToString
+        HScrollBarVerticalDistanc.Value = tmpSablona.RowsDistanc
         lblDistA.Text = tmpSablona.DistancSchool
         HScrollBarA.Value = tmpSablona.DistancSchool
         lblDistB.Text = tmpSablona.DistancPrijmeni
@@ -412,8 +412,7 @@ Public Class frmStravenky
 
     Private Sub SaveSettings()
         'Ulozit radek - Take actual data from Form (nahodit aktualni data ze formuláře)
-        Dim tmpSablona As New C_PageLabels
-        tmpSablona = cbTemplates.SelectedItem
+        Dim tmpSablona As C_PageLabels = cbTemplates.SelectedItem
         FormToTemlate(tmpSablona)
 
         'Ulozi vsechny zmenene radky. (For exite add and delete Rows)
